@@ -209,11 +209,11 @@ Module Module1
                 demo_age_system = -1
             End Try
             '---check if thisyear is in findstring
-            varHit = InStr(find_string, thisyear, CompareMethod.Binary)
+            varHit = InStr(find_string, CStr(thisyear), CompareMethod.Binary)
             If varHit = 0 Then demo_age_system = -1
-            varHit = InStr(find_string, thismonth, CompareMethod.Binary)
+            varHit = InStr(find_string, CStr(thismonth), CompareMethod.Binary)
             If varHit = 0 Then demo_age_system = -1
-            varHit = InStr(find_string, thisdate, CompareMethod.Binary)
+            varHit = InStr(find_string, CStr(thisdate), CompareMethod.Binary)
             If varHit = 0 Then demo_age_system = -1
             Return demo_age_system
         Else
