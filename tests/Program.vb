@@ -1,0 +1,39 @@
+''' <summary>The program folder the tests run in, its setup.xxml and a fresh data folder.</summary>
+Public Module Program
+    Public ReadOnly Folder As String = ClassicVehicleLogGUI.My.MyProject.Application.Info.DirectoryPath
+
+    Public ReadOnly Property SetupFile As String
+        Get
+            Return Path.Combine(Folder, "setup.xxml")
+        End Get
+    End Property
+
+    ''' <summary>Writes setup.xxml as setupform saves it, with a new empty data folder.</summary>
+    Public Function Setup(language As String, key As String, Optional name As String = "DEMO") As String
+        Dim data = Path.Combine(Path.GetTempPath(), "cvl-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(data)
+        File.WriteAllText(SetupFile, "<ROOT><EVENT EVENTID=""STAM""><EVENTTYPE STAM=""STAM""/><WELCOME>example.jpg</WELCOME>" &
+            "<LICENSEKEY>" & key & "</LICENSEKEY><LICENSENAME>" & name & "</LICENSENAME><LANGUAGE>" & language & "</LANGUAGE>" &
+            "<DATAFOLDER>" & data & "</DATAFOLDER></EVENT></ROOT>")
+        Return data
+    End Function
+
+    ''' <summary>A vehicle file holding the STAM event and the given events (type, date, km, price, text).</summary>
+    Public Sub Vehicle(data As String, name As String, ParamArray events As String()())
+        Dim xml = "<ROOT><EVENT EVENTID=""STAM""><EVENTTYPE STAMP=""STAM""/><MARK_MODEL>Morris</MARK_MODEL></EVENT>"
+        For Each e In events
+            xml &= "<EVENT EVENTID=""" & e(0) & """><EVENTTYPE STAMP=""" & e(0) & "-" & e(1) & " " & e(2) & """/><DATE>" & e(1) &
+                "</DATE><MILAGE>" & e(2) & "</MILAGE><PRICE>" & e(3) & "</PRICE><TEXT>" & e(4) & "</TEXT></EVENT>"
+        Next
+        File.WriteAllText(Path.Combine(data, name & ".xml"), xml & "</ROOT>")
+    End Sub
+
+    ''' <summary>Starts the main window as the program does and waits for its start to finish.</summary>
+    Public Function Start() As MainForm
+        Dim main = Ui.Forms.MainForm
+        main.Show()
+        Ui.Until(Function() Ui.Done)
+        Application.DoEvents()
+        Return main
+    End Function
+End Module
