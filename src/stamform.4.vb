@@ -150,22 +150,22 @@ Partial Public Class stamform
         Dim dato_stringen As String = FindNodeText("/ROOT/EVENT", "STAM", "DATE_BOUGTH", "?")
         ' A blank stored date makes the picker show today's date.
         If LTrim(RTrim(dato_stringen)) = "" Then
-            kobdato.Text = Now
+            kobdato.Value = Now
         Else
 
             ' Stored dates are read with Danish day-month-year ordering, whatever culture the
             ' machine runs under.
-            kobdato.Text = DateTime.Parse(dato_stringen, System.Globalization.CultureInfo.CreateSpecificCulture("da-DK"))
+            kobdato.Value = DateTime.Parse(dato_stringen, System.Globalization.CultureInfo.CreateSpecificCulture("da-DK"))
         End If
 
         kmvkob.Text = FindNodeText("/ROOT/EVENT", "STAM", "MILAGE_WHEN_BOUGHT", "?")
         kobspris.Text = FindNodeText("/ROOT/EVENT", "STAM", "PRICE_WHEN_BOUGHT", "?")
         dato_stringen = FindNodeText("/ROOT/EVENT", "STAM", "FIRST_REG_DATO", "?")
         If LTrim(RTrim(dato_stringen)) = "" Then
-            forstreg.Text = Now
+            forstreg.Value = Now
         Else
 
-            forstreg.Text = DateTime.Parse(dato_stringen, System.Globalization.CultureInfo.CreateSpecificCulture("da-DK"))
+            forstreg.Value = DateTime.Parse(dato_stringen, System.Globalization.CultureInfo.CreateSpecificCulture("da-DK"))
         End If
 
         welcome1.Text = FindNodeText("/ROOT/EVENT", "STAM", "WELCOME", "?")
@@ -188,10 +188,10 @@ Partial Public Class stamform
 
         dato_stringen = FindNodeText("/ROOT/EVENT", "STAM", "ALERTLASTDATE1", "?")
         If LTrim(RTrim(dato_stringen)) = "" Then
-            alertlastdate1.Text = Now
+            alertlastdate1.Value = Now
         Else
 
-            alertlastdate1.Text = DateTime.Parse(dato_stringen, System.Globalization.CultureInfo.CreateSpecificCulture("da-DK"))
+            alertlastdate1.Value = DateTime.Parse(dato_stringen, System.Globalization.CultureInfo.CreateSpecificCulture("da-DK"))
         End If
 
 
@@ -203,10 +203,10 @@ Partial Public Class stamform
 
         dato_stringen = FindNodeText("/ROOT/EVENT", "STAM", "ALERTLASTDATE2", "?")
         If LTrim(RTrim(dato_stringen)) = "" Then
-            alertlastdate2.Text = Now
+            alertlastdate2.Value = Now
         Else
 
-            alertlastdate2.Text = DateTime.Parse(dato_stringen, System.Globalization.CultureInfo.CreateSpecificCulture("da-DK"))
+            alertlastdate2.Value = DateTime.Parse(dato_stringen, System.Globalization.CultureInfo.CreateSpecificCulture("da-DK"))
         End If
 
         alertlastmilage2.Text = FindNodeText("/ROOT/EVENT", "STAM", "ALERTLASTMILAGE2", "?")

@@ -1,3 +1,4 @@
+Imports System.Diagnostics
 ''' <summary>The program folder the tests run in, its setup.xxml and a fresh data folder.</summary>
 Public Module Program
     Public ReadOnly Folder As String = ClassicVehicleLogGUI.My.MyProject.Application.Info.DirectoryPath
@@ -8,10 +9,15 @@ Public Module Program
         End Get
     End Property
 
+    Public Function DataFolder() As String
+        Dim data = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "cvl-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(data)
+        Return data
+    End Function
+
     ''' <summary>Writes setup.xxml as setupform saves it, with a new empty data folder.</summary>
     Public Function Setup(language As String, key As String, Optional name As String = "DEMO") As String
-        Dim data = Path.Combine(Path.GetTempPath(), "cvl-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(data)
+        Dim data = DataFolder()
         File.WriteAllText(SetupFile, "<ROOT><EVENT EVENTID=""STAM""><EVENTTYPE STAM=""STAM""/><WELCOME>example.jpg</WELCOME>" &
             "<LICENSEKEY>" & key & "</LICENSEKEY><LICENSENAME>" & name & "</LICENSENAME><LANGUAGE>" & language & "</LANGUAGE>" &
             "<DATAFOLDER>" & data & "</DATAFOLDER></EVENT></ROOT>")
@@ -26,6 +32,29 @@ Public Module Program
                 "</DATE><MILAGE>" & e(2) & "</MILAGE><PRICE>" & e(3) & "</PRICE><TEXT>" & e(4) & "</TEXT></EVENT>"
         Next
         File.WriteAllText(Path.Combine(data, name & ".xml"), xml & "</ROOT>")
+    End Sub
+
+    ''' <summary>Starts the built program in its own process and waits for its main window.</summary>
+    Public Function Launch() As Process
+        Dim run = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Folder, "ClassicVehicleLogGUI.exe") & """") With {.UseShellExecute = False})
+        Dim deadline = DateTime.Now.AddSeconds(30)
+        While Window(run) = "" AndAlso DateTime.Now < deadline
+            Threading.Thread.Sleep(200)
+        End While
+        If Window(run) = "" Then run.Kill() : Throw New TimeoutException("the main window did not show")
+        Return run
+    End Function
+
+    Private Function Window(run As Process) As String
+        Dim xdotool = Process.Start(New ProcessStartInfo("xdotool", "search --onlyvisible --name ""Clas.Log Main""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim id = xdotool.StandardOutput.ReadToEnd().Trim()
+        xdotool.WaitForExit()
+        Return id.Split(CChar(vbLf))(0)
+    End Function
+
+    ''' <summary>Clicks with the mouse at a point of the program's main window, with xdotool.</summary>
+    Public Sub Click(run As Process, x As Integer, y As Integer)
+        Process.Start("xdotool", "mousemove --window " & Window(run) & " " & x & " " & y & " click 1").WaitForExit()
     End Sub
 
     ''' <summary>Starts the main window as the program does and waits for its start to finish.</summary>

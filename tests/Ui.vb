@@ -58,11 +58,19 @@ Public Module Ui
         End Get
     End Property
 
+    ''' <summary>Picks a folder in Mono's folder dialog and presses OK, as a user does.</summary>
+    Public Sub Choose(dialog As Form, folder As String)
+        Dim tree = All(dialog).OfType(Of TreeView)().First()
+        tree.GetType().GetProperty("SelectedPath", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).SetValue(tree, folder)
+        All(dialog).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
+    End Sub
+
     Public Sub Run(body As Action)
         Messages.Clear()
         answers.Clear()
         steps.Clear()
         answered.Clear()
+        stepFailure = Nothing
         Dim failure As Exception = Nothing
         Dim thread As New Thread(
             Sub()
@@ -88,8 +96,24 @@ Public Module Ui
         thread.SetApartmentState(ApartmentState.STA)
         thread.Start()
         If Not thread.Join(120000) Then Throw New TimeoutException("a dialog was left open; messages: " & String.Join(" | ", Messages))
+        If stepFailure IsNot Nothing Then ExceptionDispatchInfo.Capture(stepFailure).Throw()
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
+
+    Private stepFailure As Exception
+
+    Private Sub RunStep(form As Form, action As Action(Of Form))
+        Try
+            action(form)
+        Catch ex As Exception
+            If stepFailure Is Nothing Then stepFailure = ex
+            form.Close()
+        End Try
+    End Sub
+
+    Private Function All(parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(All(c)))
+    End Function
 
     Private Function MessageText(box As Form) As String
         Dim field = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
@@ -97,7 +121,7 @@ Public Module Ui
     End Function
 
     Private Sub Tick(sender As Object, e As EventArgs)
-        If Environment.GetEnvironmentVariable("UI_TRACE") <> "" Then Console.WriteLine("tick " & String.Join(",", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.Name & ":" & f.Visible)))
+        If Environment.GetEnvironmentVariable("UI_TRACE") <> "" Then Console.WriteLine("tick " & String.Join(",", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.Name & ":" & f.GetType().Name & ":" & f.Visible)))
         Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToList()
         Dim box = open.FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso Not answered.Contains(f))
         If box IsNot Nothing Then
@@ -112,6 +136,6 @@ Public Module Ui
         If steps.Count = 0 OrElse open.Any(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible) Then Return
         Dim form = open.FirstOrDefault(Function(f) f.Name = steps.Peek().Key)
         ' Posted, not run here: the timer does not tick again while its own handler runs.
-        If form IsNot Nothing Then form.BeginInvoke(steps.Dequeue().Value, form)
+        If form IsNot Nothing Then form.BeginInvoke(New Action(Of Form, Action(Of Form))(AddressOf RunStep), form, steps.Dequeue().Value)
     End Sub
 End Module
