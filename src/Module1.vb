@@ -594,6 +594,7 @@ Jump_to_End:
         If found_sw = "N" Then
             Return ("APPEND")
         Else
+            Return result
         End If
     End Function
 

@@ -54,7 +54,7 @@ Public Module Program
 
     ''' <summary>Clicks with the mouse at a point of the program's main window, with xdotool.</summary>
     Public Sub Click(run As Process, x As Integer, y As Integer)
-        Process.Start("xdotool", "mousemove --window " & Window(run) & " " & x & " " & y & " click 1").WaitForExit()
+        Process.Start("xdotool", "windowraise " & Window(run) & " mousemove --window " & Window(run) & " " & x & " " & y & " click 1").WaitForExit()
     End Sub
 
     ''' <summary>Starts the main window as the program does and waits for its start to finish.</summary>
