@@ -115,7 +115,7 @@ Public Class MainFormTests
         Using run = Program.Launch()
             Dim ended = False
             For attempt = 1 To 5
-                Program.Click(run, 766, 645) ' the Exit program button
+                Program.Keys(run, "alt+e")
                 ended = run.WaitForExit(2000)
                 If ended Then Exit For
             Next

@@ -52,9 +52,9 @@ Public Module Program
         Return id.Split(CChar(vbLf))(0)
     End Function
 
-    ''' <summary>Clicks with the mouse at a point of the program's main window, with xdotool.</summary>
-    Public Sub Click(run As Process, x As Integer, y As Integer)
-        Process.Start("xdotool", "windowraise " & Window(run) & " mousemove --window " & Window(run) & " " & x & " " & y & " click 1").WaitForExit()
+    ''' <summary>Types keys into the program's main window with xdotool.</summary>
+    Public Sub Keys(run As Process, keys As String)
+        Process.Start("xdotool", "windowactivate --sync " & Window(run) & " key " & keys).WaitForExit()
     End Sub
 
     ''' <summary>Starts the main window as the program does and waits for its start to finish.</summary>
