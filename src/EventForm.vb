@@ -59,13 +59,11 @@ Public Class EventForm
             ev_choice = MY_ChoiceX
             ev_key = MY_Event_KeyX
             ev_type.Text = Event_Translate(ev_choice, "FRAXML")
-            If text_only(ev_choice) Then
-                ev_date.Value = Today
-                ev_km.Text = ""
-            Else
-                ev_date.Value = DateTime.ParseExact(MY_gemdate, "dd-MM-yyyy", CultureInfo.InvariantCulture)
-                ev_km.Text = MY_gemkm
-            End If
+            ' A blank grid row gives no date; the picker then shows today.
+            Dim day As Date = Today
+            DateTime.TryParseExact(MY_gemdate, "dd-MM-yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, day)
+            ev_date.Value = If(day = Date.MinValue, Today, day)
+            ev_km.Text = If(text_only(ev_choice), "", MY_gemkm)
             ev_price.Text = read_sub("PRICE")
             ev_text.Text = read_sub("TEXT")
         Else
