@@ -8,7 +8,7 @@ Public Class AboutHelpTests
             Dim id = search.StandardOutput.ReadToEnd().Trim()
             search.WaitForExit()
             If id <> "" Then
-                Process.Start("xdotool", "windowclose " & id.Split(CChar(vbLf))(0)).WaitForExit()
+                Process.Start("xdotool", "windowkill " & id.Split(CChar(vbLf))(0)).WaitForExit()
                 Return True
             End If
             Threading.Thread.Sleep(200)
