@@ -38,7 +38,7 @@ Partial Class searchform
         '
         'Label10
         '
-        Me.Label10.Font = New System.Drawing.Font("Microsoft Sans Serif", 24.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label10.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label10.Text = "Label10"
         Me.Label10.TextAlign = System.Drawing.ContentAlignment.TopCenter
         Me.Label10.Location = New System.Drawing.Point(12, 9)
@@ -175,6 +175,7 @@ Partial Class searchform
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.Label10)
         Me.Name = "searchform"
+        Me.TopMost = True
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

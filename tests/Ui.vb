@@ -121,7 +121,6 @@ Public Module Ui
     End Function
 
     Private Sub Tick(sender As Object, e As EventArgs)
-        If Environment.GetEnvironmentVariable("UI_TRACE") <> "" Then Console.WriteLine("tick " & String.Join(",", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.Name & ":" & f.GetType().Name & ":" & f.Visible)))
         Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToList()
         Dim box = open.FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso Not answered.Contains(f))
         If box IsNot Nothing Then

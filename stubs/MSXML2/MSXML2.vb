@@ -193,8 +193,11 @@ Namespace MSXML2
         End Function
 
         Public Sub save(ByVal path As Object)
+            ' Written as it stands, without indenting, as MSXML does.
             Using stream As New FileStream(CStr(path), FileMode.Create, FileAccess.Write)
-                Doc.Save(stream)
+                Using writer = XmlWriter.Create(stream, New XmlWriterSettings With {.Encoding = New System.Text.UTF8Encoding(False)})
+                    Doc.Save(writer)
+                End Using
             End Using
         End Sub
 
