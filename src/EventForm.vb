@@ -1,5 +1,3 @@
-Imports System.Globalization
-
 Public Class EventForm
     ' The key (STAMP) and English type of the event shown. The key is "" while a new event is not
     ' saved yet.
@@ -61,7 +59,7 @@ Public Class EventForm
             ev_type.Text = Event_Translate(ev_choice, "FRAXML")
             ' A blank grid row gives no date; the picker then shows today.
             Dim day As Date = Today
-            DateTime.TryParseExact(MY_gemdate, "dd-MM-yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, day)
+            DateTime.TryParseExact(MY_gemdate, "dd-MM-yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, day)
             ev_date.Value = If(day = Date.MinValue, Today, day)
             ev_km.Text = If(text_only(ev_choice), "", MY_gemkm)
             ev_price.Text = read_sub("PRICE")
