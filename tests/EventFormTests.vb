@@ -6,12 +6,10 @@ Public Class EventFormTests
         data = Program.Setup("English/US", "DEMO")
         Program.Vehicle(data, "MG", events)
         Dim main = Program.Start()
-        Ui.OnShown("stamform", Sub(f)
-                                   action(DirectCast(f, stamform))
-                                   f.Close()
-                               End Sub)
-        main.File1.SelectedIndex = 0
-        Ui.Raise(main, "File1_DoubleClick")
+        Program.Open(main, Sub(record)
+                               action(record)
+                               record.Close()
+                           End Sub)
     End Sub
 
     ''' <summary>Fills in the event dialog and saves; the dialog closes afterwards.</summary>

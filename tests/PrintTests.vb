@@ -10,14 +10,11 @@ Public Class PrintTests
                    Program.Vehicle(data, "MG", {"LOG", "15-03-2026", "52000", "0", "first drive"}, {"REPAIR", "10-04-2026", "52100", "450", "brake pads"},
                                    {"FUELLING", "01-05-2026", "52300", "60", "40 litres"}, {"LOG", "20-05-2026", "52500", "0", text}, {"REPAIR", "02-06-2026", "52600", "120", "oil change"})
                    Dim main = Program.Start()
-                   Ui.OnShown("stamform", Sub(f)
-                                              Dim record = DirectCast(f, stamform)
-                                              Ui.Raise(record, "ToolStripMenuItem5_Click")
-                                              action(Ui.Forms.print_form, record)
-                                              f.Close()
-                                          End Sub)
-                   main.File1.SelectedIndex = 0
-                   Ui.Raise(main, "File1_DoubleClick")
+                   Program.Open(main, Sub(record)
+                                          Ui.Raise(record, "ToolStripMenuItem5_Click")
+                                          action(Ui.Forms.print_form, record)
+                                          record.Close()
+                                      End Sub)
                End Sub)
     End Sub
 

@@ -57,6 +57,14 @@ Public Module Program
         Process.Start("xdotool", "windowactivate --sync " & Window(run) & " key " & keys).WaitForExit()
     End Sub
 
+    ''' <summary>Opens the record of the first vehicle in the main window's list, as a double-click
+    ''' does, and runs the action in it.</summary>
+    Public Sub Open(main As MainForm, action As Action(Of stamform))
+        Ui.OnShown("stamform", Sub(f) action(DirectCast(f, stamform)))
+        main.File1.SelectedIndex = 0
+        Ui.Raise(main, "File1_DoubleClick")
+    End Sub
+
     ''' <summary>Starts the main window as the program does and waits for its start to finish.</summary>
     Public Function Start() As MainForm
         Dim main = Ui.Forms.MainForm

@@ -7,14 +7,12 @@ Public Class SearchformTests
                    Dim data = Program.Setup("English/US", "DEMO")
                    Program.Vehicle(data, "MG", {"LOG", "15-06-2026", "52300", "120", "Oil change"}, {"REPAIR", "20-06-2026", "52400", "80", "brakes"}, {"LOG", "01-07-2026", "52900", "0", "more oil"})
                    Dim main = Program.Start()
-                   Ui.OnShown("stamform", Sub(f)
-                                              Ui.Raise(f, "SogToolStripMenuItem_Click")
-                                              action(Ui.Forms.searchform)
-                                              Ui.Forms.searchform.command2.PerformClick()
-                                              f.Close()
-                                          End Sub)
-                   main.File1.SelectedIndex = 0
-                   Ui.Raise(main, "File1_DoubleClick")
+                   Program.Open(main, Sub(record)
+                                          Ui.Raise(record, "SogToolStripMenuItem_Click")
+                                          action(Ui.Forms.searchform)
+                                          Ui.Forms.searchform.command2.PerformClick()
+                                          record.Close()
+                                      End Sub)
                End Sub)
     End Sub
 

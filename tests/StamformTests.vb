@@ -1,18 +1,11 @@
 Public Class StamformTests
-    ''' <summary>Opens the vehicle record from the main window's list, as a double-click does.</summary>
-    Private Shared Sub Open(main As MainForm, action As Action(Of stamform))
-        Ui.OnShown("stamform", Sub(f) action(DirectCast(f, stamform)))
-        main.File1.SelectedIndex = 0
-        Ui.Raise(main, "File1_DoubleClick")
-    End Sub
-
     <Fact>
     Public Sub SaveWritesTheFieldsAndAReopenShowsThem()
         Ui.Run(Sub()
                    Dim data = Program.Setup("English/US", "DEMO")
                    Program.Vehicle(data, "MG", {"LOG", "15-06-2026", "52300", "120", "oil change"})
                    Dim main = Program.Start()
-                   Open(main, Sub(record)
+                   Program.Open(main, Sub(record)
                                   record.markmodel.Text = "MGB GT"
                                   record.Regno.Text = "AB 12 345"
                                   record.Button3.PerformClick()
@@ -23,7 +16,7 @@ Public Class StamformTests
                    Assert.Contains("<REGNO>AB 12 345</REGNO>", xml)
                    Assert.Equal({"Basic information has been updated"}, Ui.Messages)
                    Dim seen As String = Nothing
-                   Open(main, Sub(record)
+                   Program.Open(main, Sub(record)
                                   seen = record.markmodel.Text & "|" & record.Regno.Text & "|" & record.DataGridView_log.Rows.Count
                                   record.Button1.PerformClick()
                               End Sub)
@@ -38,7 +31,7 @@ Public Class StamformTests
                    Program.Vehicle(data, "MG")
                    Dim main = Program.Start()
                    Dim refreshed As String = Nothing
-                   Open(main, Sub(record)
+                   Program.Open(main, Sub(record)
                                   record.markmodel.Text = "changed"
                                   Ui.Raise(record, "GenopfriskToolStripMenuItem_Click")
                                   refreshed = record.markmodel.Text
@@ -58,7 +51,7 @@ Public Class StamformTests
                    Dim data = Program.Setup("English/US", "DEMO")
                    Program.Vehicle(data, "MG")
                    Dim main = Program.Start()
-                   Open(main, Sub(record)
+                   Program.Open(main, Sub(record)
                                   Ui.Answer("Yes")
                                   record.Button4.PerformClick()
                               End Sub)
