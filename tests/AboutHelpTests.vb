@@ -48,6 +48,15 @@ Public Class AboutHelpTests
     End Sub
 
     <Fact>
+    Public Sub HomepageLinkOpensTheAddressInTheBrowser()
+        Ui.Run(Sub()
+                   Program.Setup("English/US", "DEMO")
+                   Ui.Raise(Program.Start(), "LinkLabel1_LinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
+               End Sub)
+        Assert.True(Shows("www.bravivo.com/classicvehiclelog - Web browser"))
+    End Sub
+
+    <Fact>
     Public Sub ShowPictureOpensTheViewerOrSaysThePictureIsMissing()
         Ui.Run(Sub()
                    Dim data = Program.Setup("English/US", "DEMO")
