@@ -325,7 +325,6 @@ Partial Class print_form
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.Label1)
         Me.Name = "print_form"
-        Me.TopMost = True
         Me.Text = "print_form"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()

@@ -175,7 +175,6 @@ Partial Class searchform
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.Label10)
         Me.Name = "searchform"
-        Me.TopMost = True
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

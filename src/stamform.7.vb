@@ -218,7 +218,7 @@ Partial Public Class stamform
 
         ' My.Forms keeps one default instance, so repeated clicks show the same search form. A new
         ' one is made only after it has been disposed.
-        My.Forms.searchform.Show()
+        My.Forms.searchform.ShowDialog()
 
 
     End Sub
@@ -241,7 +241,7 @@ Partial Public Class stamform
         Me.TabPage6.Show()
 
         ' Opened with My.Forms as well, so only one print view exists at a time.
-        My.Forms.print_form.Show()
+        My.Forms.print_form.ShowDialog()
 
 
     End Sub
