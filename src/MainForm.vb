@@ -84,7 +84,7 @@ Public Class MainForm
             ' "". This handler stays in force until the method ends.
             On Error GoTo whatever
             If MyFile <> "" Then
-                PictureBox1.Image = Bitmap.FromFile(newn)
+                PictureBox1.Image = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(newn)))
                 MY_setuppict = newn
             Else
                 If PictureBox1.Image IsNot Nothing Then
@@ -435,11 +435,11 @@ whatever:
             ' If the picture fails to load, the previous image is kept and only refreshed.
             On Error GoTo 1
             If MyFile <> "" Then
-                PictureBox1.Image = Bitmap.FromFile(NPicFile)
+                PictureBox1.Image = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(NPicFile)))
             Else
                 ' A record without its own picture shows the setup picture instead.
                 If MY_setuppict <> "" Then
-                    PictureBox1.Image = Bitmap.FromFile(MY_setuppict)
+                    PictureBox1.Image = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(MY_setuppict)))
                 Else
                     If PictureBox1.Image IsNot Nothing Then
                         PictureBox1.Image.Dispose()

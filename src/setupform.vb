@@ -218,7 +218,7 @@ Public Class setupform
         On Error GoTo picnotfound
 
         If MyFile <> "" Then
-            PictureBox1.Image = System.Drawing.Image.FromFile(filen)
+            PictureBox1.Image = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(filen)))
         Else
             If Not PictureBox1.Image Is Nothing Then
                 PictureBox1.Image.Dispose()

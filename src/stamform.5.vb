@@ -87,7 +87,7 @@ Partial Public Class stamform
         End If
 
         ' Dir returns "" when no such file exists. That case clears the picture instead of letting
-        ' FromFile throw.
+        ' the load throw.
         MyFile = Microsoft.VisualBasic.Dir(MY_MY_directory, vbNormal)
      
   
@@ -95,11 +95,10 @@ Partial Public Class stamform
         ' then keeps whatever image it already had.
         On Error GoTo InvalidFile
         If MyFile <> "" Then
-            PictureBox1.Image = Bitmap.FromFile(MY_MY_directory)
+            PictureBox1.Image = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(MY_MY_directory)))
         Else
             If Not PictureBox1.Image Is Nothing Then
-                ' The old image is disposed before it is dropped. Image.FromFile holds the file
-                ' open until its image is disposed.
+                ' The old image is disposed before it is dropped.
                 PictureBox1.Image.Dispose()
                 PictureBox1.Image = Nothing
             End If

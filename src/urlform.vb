@@ -120,8 +120,7 @@ Public Class urlform
         ' If a load fails, the previous preview stays shown.
         On Error GoTo ErrorHandler
         If MyFile <> "" Then
-            ' GDI+ keeps a file opened with Image.FromFile locked until the image is disposed.
-            PictureBox1.Image = System.Drawing.Image.FromFile(wfn)
+            PictureBox1.Image = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(wfn)))
         Else
             If Not (PictureBox1.Image Is Nothing) Then
                 PictureBox1.Image.Dispose()

@@ -73,10 +73,14 @@ Public Class MainFormTests
         Ui.Run(Sub()
                    Dim data = Program.Setup("English/US", "DEMO")
                    Program.Vehicle(data, "MG", {"LOG", "15-06-2026", "52300", "120", "oil change"}, {"REPAIR", "20-06-2026", "52400", "80", "brakes"})
+                   Dim vehicle = Path.Combine(data, "MG.xml")
+                   File.WriteAllText(vehicle, File.ReadAllText(vehicle).Replace("<MARK_MODEL>", "<WELCOME>car.jpg</WELCOME><MARK_MODEL>"))
+                   Diagnostics.Process.Start("convert", "-size 40x30 xc:green """ & Path.Combine(data, "car.jpg") & """").WaitForExit()
                    Dim main = Program.Start()
                    main.File1.SelectedIndex = 0
                    Ui.Raise(main, "File1_Click")
                    Assert.Equal("MG", VehichleNameX)
+                   Assert.Equal(40, main.PictureBox1.Image.Width)
                    Assert.Empty(Ui.Messages)
                    Dim seen As String = Nothing
                    Ui.OnShown("stamform", Sub(f)
