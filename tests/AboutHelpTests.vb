@@ -4,11 +4,9 @@ Public Class AboutHelpTests
     ''' <summary>Waits for a window of that name, as the stand-ins show them, and closes it.</summary>
     Private Shared Function Shows(name As String) As Boolean
         For n = 1 To 50
-            Dim search = Process.Start(New ProcessStartInfo("xdotool", "search --onlyvisible --name """ & name & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Dim id = search.StandardOutput.ReadToEnd().Trim()
-            search.WaitForExit()
+            Dim id = Program.Window(name)
             If id <> "" Then
-                Process.Start("xdotool", "windowkill " & id.Split(CChar(vbLf))(0)).WaitForExit()
+                Process.Start("xdotool", "windowkill " & id).WaitForExit()
                 Return True
             End If
             Threading.Thread.Sleep(200)

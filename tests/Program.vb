@@ -38,15 +38,16 @@ Public Module Program
     Public Function Launch() As Process
         Dim run = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Folder, "ClassicVehicleLogGUI.exe") & """") With {.UseShellExecute = False})
         Dim deadline = DateTime.Now.AddSeconds(30)
-        While Window(run) = "" AndAlso DateTime.Now < deadline
+        While Window("Clas.Log Main") = "" AndAlso DateTime.Now < deadline
             Threading.Thread.Sleep(200)
         End While
-        If Window(run) = "" Then run.Kill() : Throw New TimeoutException("the main window did not show")
+        If Window("Clas.Log Main") = "" Then run.Kill() : Throw New TimeoutException("the main window did not show")
         Return run
     End Function
 
-    Private Function Window(run As Process) As String
-        Dim xdotool = Process.Start(New ProcessStartInfo("xdotool", "search --onlyvisible --name ""Clas.Log Main""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+    ''' <summary>The first visible window whose title matches the pattern, or "".</summary>
+    Public Function Window(title As String) As String
+        Dim xdotool = Process.Start(New ProcessStartInfo("xdotool", "search --onlyvisible --name """ & title & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim id = xdotool.StandardOutput.ReadToEnd().Trim()
         xdotool.WaitForExit()
         Return id.Split(CChar(vbLf))(0)
@@ -54,7 +55,7 @@ Public Module Program
 
     ''' <summary>Types keys into the program's main window with xdotool.</summary>
     Public Sub Keys(run As Process, keys As String)
-        Process.Start("xdotool", "windowactivate --sync " & Window(run) & " key " & keys).WaitForExit()
+        Process.Start("xdotool", "windowactivate --sync " & Window("Clas.Log Main") & " key " & keys).WaitForExit()
     End Sub
 
     ''' <summary>Opens the record of the first vehicle in the main window's list, as a double-click
