@@ -72,9 +72,9 @@ Public Class MainForm
             ' the sum check below and are handled separately.
             Lic = Val(FindNodeText("/ROOT/EVENT", "STAM", "LICENSEKEY", "?"))
             MY_licenseKey = UCase(FindNodeText("/ROOT/EVENT", "STAM", "LICENSEKEY", "?"))
-            ' A WELCOME name without a backslash is taken relative to the data folder; otherwise
+            ' A WELCOME name without a backslash or slash is taken relative to the data folder; otherwise
             ' it is used as a full path.
-            If InStr(WE, "\") = 0 Then
+            If InStr(WE, "\") = 0 And InStr(WE, "/") = 0 Then
                 newn = MY_folder & "\" & WE
             Else
                 newn = WE
@@ -426,7 +426,7 @@ whatever:
             NPicFile = FindNodeText("/ROOT/EVENT", "STAM", "WELCOME", "?")
             ' The same relative-path rule as in Form1_Load, but an empty WELCOME stays empty and
             ' no picture file is looked up.
-            If InStr(NPicFile, "\") = 0 And Len(NPicFile) > 0 Then
+            If InStr(NPicFile, "\") = 0 And InStr(NPicFile, "/") = 0 And Len(NPicFile) > 0 Then
                 NPicFile = MY_folder & "\" & NPicFile
             End If
             If LTrim(RTrim(NPicFile)) <> "" Then

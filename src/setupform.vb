@@ -194,7 +194,7 @@ Public Class setupform
     Private Sub welcome_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles welcome.TextChanged
         Dim filen As String
 
-        If InStr(welcome.Text, "\") = 0 Then
+        If InStr(welcome.Text, "\") = 0 And InStr(welcome.Text, "/") = 0 Then
             filen = MY_folder & "\" & welcome.Text
         Else
             filen = welcome.Text

@@ -78,9 +78,9 @@ Partial Public Class stamform
         End If
         Dim MY_MY_directory As String
 
-        ' A bare file name is resolved against MY_folder. Text containing any backslash is used as
+        ' A bare file name is resolved against MY_folder. Text containing any backslash or slash is used as
         ' an absolute path unchanged.
-        If InStr(welcome1.Text, "\") = 0 Then
+        If InStr(welcome1.Text, "\") = 0 And InStr(welcome1.Text, "/") = 0 Then
             MY_MY_directory = MY_folder + "\" + welcome1.Text
         Else
             MY_MY_directory = welcome1.Text

@@ -108,9 +108,9 @@ Public Class urlform
     Private Sub eventurl_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles eventurl.TextChanged
         Dim wfn As String
 
-        ' A name without a backslash is resolved against MY_folder, matching the relative form
+        ' A name without a backslash or slash is resolved against MY_folder, matching the relative form
         ' stored by command5.
-        If InStr(eventurl.Text, "\") = 0 Then
+        If InStr(eventurl.Text, "\") = 0 And InStr(eventurl.Text, "/") = 0 Then
             wfn = MY_folder & "\" & eventurl.Text
         Else
             wfn = eventurl.Text
@@ -317,7 +317,7 @@ ErrorHandler:
         Dim pix As String
 
         pix = eventurl.Text
-        If InStr(pix, "\") = 0 Then
+        If InStr(pix, "\") = 0 And InStr(pix, "/") = 0 Then
             pix = MY_folder & "\" & pix
         Else
             pix = eventurl.Text
@@ -326,7 +326,7 @@ ErrorHandler:
         MyFile = pix
 
 
-        If InStr(MyFile, "\") = 0 Then
+        If InStr(MyFile, "\") = 0 And InStr(MyFile, "/") = 0 Then
             MyFile = MY_folder & "\" & MyFile
         Else
             MyFile = MyFile

@@ -94,6 +94,22 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub ClickShowsAPictureGivenAsAFullPathOutsideTheDataFolder()
+        Ui.Run(Sub()
+                   Dim data = Program.Setup("English/US", "DEMO")
+                   Program.Vehicle(data, "MG")
+                   Dim picture = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName, "car.jpg")
+                   Dim vehicle = Path.Combine(data, "MG.xml")
+                   File.WriteAllText(vehicle, File.ReadAllText(vehicle).Replace("<MARK_MODEL>", "<WELCOME>" & picture & "</WELCOME><MARK_MODEL>"))
+                   Diagnostics.Process.Start("convert", "-size 30x20 xc:red """ & picture & """").WaitForExit()
+                   Dim main = Program.Start()
+                   main.File1.SelectedIndex = 0
+                   Ui.Raise(main, "File1_Click")
+                   Assert.Equal(30, main.PictureBox1.Image.Width)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MenusBrowseRefreshRequirementsAndFuture()
         Ui.Run(Sub()
                    Dim data = Program.Setup("English/US", "DEMO")
