@@ -98,7 +98,7 @@ Public Class MainFormTests
         Ui.Run(Sub()
                    Dim data = Program.Setup("English/US", "DEMO")
                    Program.Vehicle(data, "MG")
-                   Dim picture = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName, "car.jpg")
+                   Dim picture = Path.Combine(Program.DataFolder(), "car.jpg")
                    Dim vehicle = Path.Combine(data, "MG.xml")
                    File.WriteAllText(vehicle, File.ReadAllText(vehicle).Replace("<MARK_MODEL>", "<WELCOME>" & picture & "</WELCOME><MARK_MODEL>"))
                    Diagnostics.Process.Start("convert", "-size 30x20 xc:red """ & picture & """").WaitForExit()
