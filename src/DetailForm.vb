@@ -341,13 +341,13 @@ Public Class DetailForm
 
         ' Label8 is hidden and holds the number of the selected detail-line. Update and delete use
         ' it to build the node names.
-        Label8.Text = Mid(list2.Text, InStr(list2.Text, "¤") + 1)
+        Label8.Text = Mid(list2.Text, InStrRev(list2.Text, "¤") + 1)
 
-        det_text.Text = FindDetail("/ROOT/EVENT", my_choice, "?", save_key, "", "DETAIL_TEXT_" & Mid(list2.Text, InStr(list2.Text, "¤") + 1), "S")
-        det_lev.Text = FindDetail("/ROOT/EVENT", my_choice, "?", save_key, "", "DETAIL_SUPP_" & Mid(list2.Text, InStr(list2.Text, "¤") + 1), "S")
-        det_vnr.Text = FindDetail("/ROOT/EVENT", my_choice, "?", save_key, "", "DETAIL_PARTNMB_" & Mid(list2.Text, InStr(list2.Text, "¤") + 1), "S")
-        det_pris.Text = FindDetail("/ROOT/EVENT", my_choice, "?", save_key, "", "DETAIL_PRICE_" & Mid(list2.Text, InStr(list2.Text, "¤") + 1), "S")
-        det_antal.Text = FindDetail("/ROOT/EVENT", my_choice, "?", save_key, "", "DETAIL_NMB_" & Mid(list2.Text, InStr(list2.Text, "¤") + 1), "S")
+        det_text.Text = FindDetail("/ROOT/EVENT", my_choice, "?", save_key, "", "DETAIL_TEXT_" & Mid(list2.Text, InStrRev(list2.Text, "¤") + 1), "S")
+        det_lev.Text = FindDetail("/ROOT/EVENT", my_choice, "?", save_key, "", "DETAIL_SUPP_" & Mid(list2.Text, InStrRev(list2.Text, "¤") + 1), "S")
+        det_vnr.Text = FindDetail("/ROOT/EVENT", my_choice, "?", save_key, "", "DETAIL_PARTNMB_" & Mid(list2.Text, InStrRev(list2.Text, "¤") + 1), "S")
+        det_pris.Text = FindDetail("/ROOT/EVENT", my_choice, "?", save_key, "", "DETAIL_PRICE_" & Mid(list2.Text, InStrRev(list2.Text, "¤") + 1), "S")
+        det_antal.Text = FindDetail("/ROOT/EVENT", my_choice, "?", save_key, "", "DETAIL_NMB_" & Mid(list2.Text, InStrRev(list2.Text, "¤") + 1), "S")
 
     End Sub
 

@@ -147,7 +147,7 @@ whatever:
             HelpToolStripMenuItem.Text = "&Hjælp"
             ExitToolStripMenuItem.Text = "&Afslut"
             SetupToolStripMenuItem.Text = "&Opsætning"
-            HelpToolStripMenuItem.Text = "&Vis hjælp"
+            VisDokToolStripMenuItem.Text = "&Vis hjælp"
             OmToolStripMenuItem.Text = "&Om programmet"
             FutureToolStripMenuItem.Text = "Om fremtiden"
             demandsToolStripMenuItem.Text = "&Systemkrav"
@@ -286,9 +286,9 @@ whatever:
         Mwi = My.Computer.Screen.Bounds.Width
         If Wi < 768 Or Mwi < 1024 Then
             If Mid(MY_Language, 1, 2) = "Da" Then
-                MsgBox("skærmopløsning skal være mindst 1024*768. Din er sat til : " & Wi & "*" & Mwi)
+                MsgBox("skærmopløsning skal være mindst 1024*768. Din er sat til : " & Mwi & "*" & Wi)
             Else
-                MsgBox("screenresolution has to be at least 1024*768. Yours are only set to : " & Wi & "*" & Mwi)
+                MsgBox("screenresolution has to be at least 1024*768. Yours are only set to : " & Mwi & "*" & Wi)
             End If
         End If
         Me.Refresh()
@@ -313,8 +313,8 @@ whatever:
             XMLOUTPATH = MY_folder & "\" & Text1.Text & ".xml"
             Call ReleaseObjects()
             odoc = New MSXML2.DOMDocument
-            ' A successful load is the only test for "already exists".
-            If odoc.load(XMLOUTPATH) = True Then
+            ' A file that loads, or one that is there but does not load, already exists.
+            If odoc.load(XMLOUTPATH) = True Or IO.File.Exists(XMLOUTPATH) Then
                 If Mid(UCase(MY_Language), 1, 2) = "DA" Then
                     MsgBox("Køretøj eksisterer allerede- kan ikke oprettes")
                 Else

@@ -376,7 +376,7 @@ Jump_to_End:
                         End If
                         If xnode.nodeName = nodenavn Then
                             mytext = xnode.text
-                            If Not styre_flag = "NYESTE" Then result = mytext
+                            If Not styre_flag = "NYESTE" And Not styre_flag = "MAX" Then result = mytext
                             If styre_flag = "SUM" Then wsum = wsum + Val(mytext)
                             If Mid(styre_flag, 1, 4) = "FROM" Then
                                 If Skal_Med = "Y" Then
@@ -403,8 +403,8 @@ Jump_to_End:
                                 If Val(wtext) > Val(wmax) Then
                                     If styre_flag = "MAX" And Eventid = "?" Then
                                     End If
-                                    wmax = mytext
-                                    result = wmax
+                                    wmax = wtext
+                                    result = mytext
                                     If styre_flag = "MAX" And Eventid = "?" Then
                                     End If
                                 End If
@@ -455,6 +455,7 @@ Jump_to_End:
     ''' new child with the optional attribute is appended to the last matching event.
     ''' </summary>
     Public Sub InsertNewSub(ByVal Node_level As String, ByVal Eventid As String, ByVal Newnode As String, ByVal NewAttrib As String, ByVal Attrib_value As String, ByVal mytext As String)
+        found_sw = "X"
         objnodelist = xmldoc.selectNodes(Node_level)
         objxmldomnode = objnodelist.nextNode()
 
@@ -818,6 +819,7 @@ Jump_to_End:
                 cnode.appendChild(fnode)
                 root = xmldoc.documentElement
                 root.insertBefore(cnode, ccnnnode) ' a new node (ex a new inserted U/L) The newnode is inserted (before) ccnode= the oldnode 
+                result = "ADDERET"
             End If
         End If
         If found_sw = "N" And opret_ret_dis = "D" Then

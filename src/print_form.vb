@@ -71,7 +71,7 @@ Public Class print_form
             intPrintAreaWidth = intTemp
         End If
         y_pos = marginTop
-        Y_pos_max = intPrintAreaHeight
+        Y_pos_max = marginTop + intPrintAreaHeight
     End Sub
 
     ''' <summary>
@@ -87,7 +87,7 @@ Public Class print_form
         Dim rectPage As RectangleF
         ' The rectangle gets shorter as y_pos grows, so the text is clipped to the same area used
         ' for measuring.
-        rectPage = New RectangleF(marginLeft + x_position, marginTop + y_pos, intPrintAreaWidth, intPrintAreaHeight - y_pos)
+        rectPage = New RectangleF(marginLeft + x_position, y_pos, intPrintAreaWidth, Y_pos_max - y_pos)
 
         ' The default size only applies when no font name is set. A blank name with a non-zero
         ' size keeps that size.
@@ -129,7 +129,7 @@ Public Class print_form
 
         ' The measuring box is the space left below y_pos. LineLimit makes only whole lines count,
         ' so intCharsFitted is the number of characters that are actually drawn below.
-        e.Graphics.MeasureString(Mid(print_str, intCurrentChar + 1), myFont, New SizeF(intPrintAreaWidth, intPrintAreaHeight - y_pos), fmt, intCharsFitted, intLinesFilled)
+        e.Graphics.MeasureString(Mid(print_str, intCurrentChar + 1), myFont, New SizeF(intPrintAreaWidth, Y_pos_max - y_pos), fmt, intCharsFitted, intLinesFilled)
         ' A label and its value share one printed line and may use different fonts. The taller
         ' font decides how far the line break moves down.
         If myFont.GetHeight(e.Graphics) > my_lineheight Then
@@ -180,6 +180,8 @@ Public Class print_form
         If multi_line = "N" Then
             intCurrentChar = 0
         End If
+        myFont.Dispose()
+        fmt.Dispose()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click

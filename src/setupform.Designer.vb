@@ -172,7 +172,7 @@ Partial Class setupform
         '
         'OpenFileDialog1
         '
-        Me.OpenFileDialog1.Filter = "Pictures|*.jpg;*.gif;*.bmp)|All|*.*"
+        Me.OpenFileDialog1.Filter = "Pictures|*.jpg;*.gif;*.bmp|All|*.*"
         '
         'Button1
         '

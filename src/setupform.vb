@@ -201,20 +201,23 @@ Public Class setupform
         End If
 
         ' Strips the data folder and its separator so that pictures inside it are kept as bare
-        ' file names. For example, with MY_folder "C:\Log", "C:\Log\car.jpg" becomes "car.jpg".
-        If Mid(filen, 1, Len(MY_folder)) = MY_folder Then
+        ' file names. For example, with MY_folder "C:\Log", "C:\Log\car.jpg" becomes "car.jpg",
+        ' while "C:\Logbook\car.jpg" is kept whole.
+        If Mid(filen, 1, Len(MY_folder)) = MY_folder And Mid(filen, Len(MY_folder) + 1, 1) Like "[\/]" Then
             filen = Mid(filen, Len(MY_folder) + 2)
         End If
 
         ' Setting the text raises TextChanged again. A bare name gets the folder put back in front
         ' and then stripped again, so the text comes out the same and no further event is raised.
         welcome.Text = filen
+        ' The text keeps the bare name, but the lookup below needs the data folder in front.
+        If InStr(filen, "\") = 0 And InStr(filen, "/") = 0 Then filen = MY_folder & "\" & filen
 
         ' Dir returns an empty string when no file matches, which clears the preview below.
         MyFile = Dir(filen)
 
-        ' If the file cannot be loaded as an image, the handler ends here quietly and the
-        ' PictureBox keeps whatever it showed before.
+        ' If the file cannot be loaded as an image, the handler ends here and the PictureBox is
+        ' left blank.
         On Error GoTo picnotfound
 
         If MyFile <> "" Then
@@ -228,6 +231,7 @@ Public Class setupform
         Exit Sub
 
 picnotfound:
+        PictureBox1.Image = Nothing
 
     End Sub
 
@@ -252,8 +256,7 @@ picnotfound:
         Else
             OpenFileDialog1.Filter = "pictures|*.gif;*.jpg;*.bmp;*.tif|All files|*.*"
         End If
-        OpenFileDialog1.ShowDialog()
-        welcome.Text = OpenFileDialog1.FileName
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then welcome.Text = OpenFileDialog1.FileName
     End Sub
 
     Private Sub image1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

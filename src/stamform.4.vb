@@ -405,6 +405,10 @@ Partial Public Class stamform
             ' The STAM event holds the vehicle's master data, which is read separately through
             ' FindNodeText. It is therefore not listed as an event.
             If objxmldomnode.getAttribute("EVENTID") <> "STAM" Then
+                ' Each event starts blank, so a missing child never shows the previous event's value.
+                worker = ""
+                event_price = ""
+                event_text = ""
 
                 If objxmldomnode.hasChildNodes Then
 
@@ -1312,7 +1316,7 @@ Partial Public Class stamform
             DataGridView_arrangement.Columns(2).HeaderText = "Text"
             DataGridView_arrangement.Columns(3).HeaderText = "Price"
 
-            DataGridView_kontakt.Columns(0).HeaderText = "Tekst"
+            DataGridView_kontakt.Columns(0).HeaderText = "Text"
 
             DataGridView_syn.Columns(0).HeaderText = "yyyy-m-d"
             DataGridView_syn.Columns(1).HeaderText = "Mileage"

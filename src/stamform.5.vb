@@ -70,8 +70,8 @@ Partial Public Class stamform
 
     Private Sub TextBox1_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles welcome1.TextChanged
         Me.key_pressed = "Y"
-        If Mid(welcome1.Text, 1, Len(MY_folder)) = MY_folder Then
-            ' Mid is 1-based, so Len(MY_folder) + 1 is the backslash after the folder. Skipping to
+        If Mid(welcome1.Text, 1, Len(MY_folder)) = MY_folder And Mid(welcome1.Text, Len(MY_folder) + 1, 1) Like "[\/]" Then
+            ' Mid is 1-based, so Len(MY_folder) + 1 is the separator after the folder. Skipping to
             ' + 2 keeps only the file name. With MY_folder "C:\Cars" (7 chars), "C:\Cars\bike.jpg"
             ' becomes "bike.jpg". Pictures inside the folder are thus stored relative to it.
             welcome1.Text = Mid(welcome1.Text, Len(MY_folder) + 2)
@@ -91,8 +91,8 @@ Partial Public Class stamform
         MyFile = Microsoft.VisualBasic.Dir(MY_MY_directory, vbNormal)
      
   
-        ' A file that exists but is not a readable image jumps to InvalidFile. The picture box
-        ' then keeps whatever image it already had.
+        ' A file that exists but is not a readable image jumps to InvalidFile, which leaves the
+        ' picture box blank.
         On Error GoTo InvalidFile
         If MyFile <> "" Then
             PictureBox1.Image = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(MY_MY_directory)))
@@ -106,6 +106,7 @@ Partial Public Class stamform
         Exit Sub
 
 InvalidFile:
+        PictureBox1.Image = Nothing
         PictureBox1.Refresh()
 
     End Sub
@@ -119,9 +120,8 @@ InvalidFile:
         Dim dlgResult As DialogResult
         dlgResult = OpenFileDialog1.ShowDialog()
         ' Assigning the path fires welcome1's TextChanged. That handler shortens the path relative
-        ' to MY_folder and loads the picture. If the dialog is cancelled, FileName still holds its
-        ' previous value.
-        welcome1.Text = OpenFileDialog1.FileName
+        ' to MY_folder and loads the picture. A cancelled dialog leaves the text as it was.
+        If dlgResult = DialogResult.OK Then welcome1.Text = OpenFileDialog1.FileName
 
 
     End Sub
@@ -169,7 +169,7 @@ InvalidFile:
                 MsgBox("You have to identify the task in 'what should be done' if you fill in service intervals !")
             End If
 
-            TabPage6.Show()
+            TabControl1.SelectedTab = TabPage6
             TabPage6.Focus()
             alertwhat1.Focus()
             error_flag = "Y"
@@ -185,7 +185,7 @@ InvalidFile:
                     MsgBox("You have to identify the task in 'what should be done' if you fill in service intervals !")
                 End If
 
-                TabPage6.Show()
+                TabControl1.SelectedTab = TabPage6
                 TabPage6.Focus()
                 alertwhat2.Focus()
                 error_flag = "Y"
@@ -202,7 +202,7 @@ InvalidFile:
 
 
                     End If
-                    TabPage1.Show()
+                    TabControl1.SelectedTab = TabPage1
                     TabPage1.Focus()
                     RadioButton1.Focus()
                     error_flag = "Y"

@@ -117,7 +117,7 @@ Public Class urlform
         End If
         MyFile = Dir(wfn)
         ' The handler is armed only after Dir, so it covers only loading and disposing the image.
-        ' If a load fails, the previous preview stays shown.
+        ' If a load fails, the preview is left blank.
         On Error GoTo ErrorHandler
         If MyFile <> "" Then
             PictureBox1.Image = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(wfn)))
@@ -127,7 +127,9 @@ Public Class urlform
                 PictureBox1.Image = Nothing
             End If
         End If
+        Exit Sub
 ErrorHandler:
+        PictureBox1.Image = Nothing
 
     End Sub
 
@@ -154,9 +156,9 @@ ErrorHandler:
             Exit Sub
         End If
 
-        If Mid(eventurl.Text, 1, Len(MY_folder)) = MY_folder Then
+        If Mid(eventurl.Text, 1, Len(MY_folder)) = MY_folder And Mid(eventurl.Text, Len(MY_folder) + 1, 1) Like "[\/]" Then
             ' Stores names under MY_folder relative to it. The +2 skips the folder name and the
-            ' backslash after it. For example, with MY_folder "C:\Pics" (7 characters),
+            ' separator after it. For example, with MY_folder "C:\Pics" (7 characters),
             ' "C:\Pics\car.jpg" becomes "car.jpg".
             eventurl.Text = Mid(eventurl.Text, Len(MY_folder) + 2)
         End If
@@ -279,10 +281,9 @@ ErrorHandler:
             OpenFileDialog1.Filter = "pictures|*.gif;*.jpg;*.bmp;*.tif|All files|*.*"
         End If
         OpenFileDialog1.InitialDirectory = MY_folder
-        OpenFileDialog1.ShowDialog()
-        ' The dialog result is ignored. On cancel FileName keeps its previous value. Setting the
-        ' text triggers the preview in eventurl_TextChanged.
-        eventurl.Text = OpenFileDialog1.FileName
+        ' A cancelled dialog leaves the text as it was. Setting the text triggers the preview in
+        ' eventurl_TextChanged.
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then eventurl.Text = OpenFileDialog1.FileName
     End Sub
 
     Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk

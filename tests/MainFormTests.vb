@@ -27,12 +27,17 @@ Public Class MainFormTests
     <Fact>
     Public Sub SetupSwitchesToDanishAndAnotherDataFolder()
         Ui.Run(Sub()
-                   Program.Setup("English/US", "DEMO")
+                   Dim data = Program.Setup("English/US", "DEMO")
+                   Diagnostics.Process.Start("convert", "-size 20x10 xc:blue """ & Path.Combine(data, "example.jpg") & """").WaitForExit()
                    Dim other = Program.DataFolder()
                    Program.Vehicle(other, "MG")
                    Dim main = Program.Start()
+                   Dim preview As Drawing.Image = Nothing
                    Ui.OnShown("setupform", Sub(f)
                                                Dim setup = DirectCast(f, setupform)
+                                               preview = setup.PictureBox1.Image
+                                               Ui.OnShown("", Sub(dialog) dialog.Close())
+                                               setup.Button1.PerformClick()
                                                setup.List1.SelectedIndex = 1
                                                setup.TextBox1.Text = other
                                                setup.command2.PerformClick()
@@ -42,6 +47,8 @@ Public Class MainFormTests
                    Dim saved = File.ReadAllText(Program.SetupFile)
                    Assert.Contains("<LANGUAGE>Dansk/Danish</LANGUAGE>", saved)
                    Assert.Contains("<DATAFOLDER>" & other & "</DATAFOLDER>", saved)
+                   Assert.Contains("<WELCOME>example.jpg</WELCOME>", saved)
+                   Assert.Equal(20, preview.Width)
                    Assert.Contains("Du har ændret stien til dine datafiler", Ui.Messages(0))
                    Assert.Equal("&Opret", main.Command3.Text)
                    Assert.Equal({"MG"}, main.File1.Items.Cast(Of String)())
@@ -62,9 +69,13 @@ Public Class MainFormTests
                    main.Command3.PerformClick()
                    main.Text1.Text = "morris MINOR"
                    main.Command3.PerformClick()
+                   File.WriteAllText(Path.Combine(data, "MG.xml"), "<ROOT><EVENT")
+                   main.Text1.Text = "MG"
+                   main.Command3.PerformClick()
                    Assert.Equal({"Vehicle has been added !" & vbCr & "To start working at it, double-click at it in the list above !",
-                                 "Type in the name of the new vehicle", "Vehicle exists - You can not add it !!"}, Ui.Messages)
+                                 "Type in the name of the new vehicle", "Vehicle exists - You can not add it !!", "Vehicle exists - You can not add it !!"}, Ui.Messages)
                    Assert.Single(main.File1.Items)
+                   Assert.Equal("<ROOT><EVENT", File.ReadAllText(Path.Combine(data, "MG.xml")))
                End Sub)
     End Sub
 

@@ -45,7 +45,7 @@ Public Class Module1Tests
 
     <Fact>
     Public Sub FindNodeTextSumsFromADateAndTakesTheHighest()
-        Load({"LOG", "01-05-2025", "100", "10", "a"}, {"REPAIR", "01-05-2026", "200", "20", "b"}, {"LOG", "01-06-2026", "300", "30", "c"})
+        Load({"LOG", "01-05-2025", "100", "10", "a"}, {"REPAIR", "01-05-2026", "200", "20", "b"}, {"LOG", "01-06-2026", "300", "30", "c"}, {"LOG", "01-03-2026", "250", "0", "d"})
         Assert.Equal("60", CStr(FindNodeText("/ROOT/EVENT", "?", "PRICE", "SUM")))
         Assert.Equal("50", CStr(FindNodeText("/ROOT/EVENT", "?", "PRICE", "FROM01-01-2026")))
         Assert.Equal("40", CStr(FindNodeText("/ROOT/EVENT", "LOG", "PRICE", "SUM")))

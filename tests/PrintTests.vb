@@ -55,9 +55,12 @@ Public Class PrintTests
         Print(Sub(form, record)
                   form.CheckBox2.Checked = True
                   form.CheckBox1.Checked = True
+                  ' Mono cuts a printed page at about 72% of its margin bounds; with this bottom
+                  ' margin each page's text stays above the cut.
+                  form.PrintDocument1.DefaultPageSettings.Margins.Bottom = 330
                   text = Preview(form)
               End Sub)
-        Assert.True(Order(text, "Print from ClassicVehicleLog", "Brand and Model", "Morris", "40 litres", "club run", "oil change"), text)
+        Assert.True(Order(text, "Print from ClassicVehicleLog", "Brand and Model", "Morris", "drive", "brake pads", "40 litres", "club run", "oil change"), text)
         Assert.Equal(2, PageCount(text))
     End Sub
 
@@ -83,6 +86,7 @@ Public Class PrintTests
     <Fact>
     Public Sub PageSetupMarginIsUsedByTheNextPreviewAndCloseRestoresTheSortOrder()
         Dim top As Object = Nothing
+        Dim ink As Integer
         Dim order As SortOrder
         Print(Sub(form, record)
                   record.DataGridView_all.Sort(record.DataGridView_all.Columns("Date"), System.ComponentModel.ListSortDirection.Descending)
@@ -91,10 +95,17 @@ Public Class PrintTests
                   Ui.OnShown("PrintPreviewDialog1", Sub(f) f.Close())
                   form.Button1.PerformClick()
                   top = GetType(print_form).GetField("marginTop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form)
+                  ' The first page's first dark pixel row, in hundredths of an inch as the margin.
+                  Dim preview As New Drawing.Printing.PreviewPrintController()
+                  form.PrintDocument1.PrintController = preview
+                  form.PrintDocument1.Print()
+                  Dim page = DirectCast(preview.GetPreviewPageInfo()(0).Image, Drawing.Bitmap)
+                  ink = Enumerable.Range(0, page.Height).First(Function(y) Enumerable.Range(0, page.Width).Any(Function(x) page.GetPixel(x, y).R < 128))
                   form.Button2.PerformClick()
                   order = record.DataGridView_all.SortOrder
               End Sub)
         Assert.Equal(236, top)
+        Assert.InRange(ink, 236, 260)
         Assert.Equal(SortOrder.Descending, order)
     End Sub
 
