@@ -200,18 +200,15 @@ Public Class setupform
             filen = welcome.Text
         End If
 
-        ' Strips the data folder and its separator so that pictures inside it are kept as bare
-        ' file names. For example, with MY_folder "C:\Log", "C:\Log\car.jpg" becomes "car.jpg",
-        ' while "C:\Logbook\car.jpg" is kept whole.
+        ' Strips the data folder and its separator from the text so that pictures inside it are
+        ' kept as bare file names, while filen keeps the full path for the lookup below. For
+        ' example, with MY_folder "C:\Log", "C:\Log\car.jpg" becomes "car.jpg", while
+        ' "C:\Logbook\car.jpg" is kept whole. Setting the text raises TextChanged again. A bare
+        ' name gets the folder put back in front and then stripped again, so the text comes out
+        ' the same and no further event is raised.
         If Mid(filen, 1, Len(MY_folder)) = MY_folder And Mid(filen, Len(MY_folder) + 1, 1) Like "[\/]" Then
-            filen = Mid(filen, Len(MY_folder) + 2)
+            welcome.Text = Mid(filen, Len(MY_folder) + 2)
         End If
-
-        ' Setting the text raises TextChanged again. A bare name gets the folder put back in front
-        ' and then stripped again, so the text comes out the same and no further event is raised.
-        welcome.Text = filen
-        ' The text keeps the bare name, but the lookup below needs the data folder in front.
-        If InStr(filen, "\") = 0 And InStr(filen, "/") = 0 Then filen = MY_folder & "\" & filen
 
         ' Dir returns an empty string when no file matches, which clears the preview below.
         MyFile = Dir(filen)
