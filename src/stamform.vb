@@ -2,6 +2,10 @@
 Partial Public Class stamform
     Inherits System.Windows.Forms.Form
 
+#Region " Windows Form Designer generated code "
+
+#End Region
+
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
