@@ -52,11 +52,11 @@ Public Class DetailForm
     End Sub
 
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles det_text.TextChanged
+    Private Sub det_text_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles det_text.TextChanged
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles command5.Click
+    Private Sub command5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles command5.Click
 
         Result = "XX"
         check_detail_input()

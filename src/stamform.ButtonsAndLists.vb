@@ -28,7 +28,7 @@ Partial Public Class stamform
 
     End Sub
 
-    Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label22.Click
+    Private Sub Label22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label22.Click
 
     End Sub
 
@@ -40,7 +40,7 @@ Partial Public Class stamform
 
     End Sub
 
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles maxdate.TextChanged
+    Private Sub maxdate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles maxdate.TextChanged
 
     End Sub
 
@@ -68,7 +68,7 @@ Partial Public Class stamform
 
     End Sub
 
-    Private Sub TextBox1_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles welcome1.TextChanged
+    Private Sub welcome1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles welcome1.TextChanged
         Me.key_pressed = "Y"
         If Mid(welcome1.Text, 1, Len(MY_folder)) = MY_folder And Mid(welcome1.Text, Len(MY_folder) + 1, 1) Like "[\/]" Then
             ' Mid is 1-based, so Len(MY_folder) + 1 is the separator after the folder. Skipping to
@@ -357,7 +357,7 @@ InvalidFile:
 
     End Sub
 
-    Private Sub TabPage6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles log_option.Click
+    Private Sub log_option_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles log_option.Click
 
     End Sub
 
@@ -407,7 +407,7 @@ InvalidFile:
     End Sub
 
 
-    Private Sub DataGridView2_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_log.CellContentClick
+    Private Sub DataGridView_log_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_log.CellContentClick
 
 
     End Sub
@@ -462,7 +462,7 @@ InvalidFile:
         MY_gemkm = "?"
     End Sub
 
-    Private Sub DataGridView2_CellContentClick_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_mangler.CellContentClick
+    Private Sub DataGridView_mangler_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_mangler.CellContentClick
 
     End Sub
 
@@ -518,7 +518,7 @@ InvalidFile:
 
     End Sub
 
-    Private Sub DataGridView_rep_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView_tankning.MouseDown
+    Private Sub DataGridView_tankning_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView_tankning.MouseDown
 
     End Sub
 
@@ -556,7 +556,7 @@ InvalidFile:
 
     End Sub
 
-    Private Sub DataGridView_rep_MouseDown1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView_rep.MouseDown
+    Private Sub DataGridView_rep_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView_rep.MouseDown
 
     End Sub
 

@@ -373,7 +373,7 @@ Partial Public Class stamform
         key_pressed = "Y"
     End Sub
 
-    Private Sub BilederRilBegivenhedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
+    Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
         ' If the check sets resp_felt to "FEJL", the dialog is not opened and the picked event is
         ' not copied.
         check_om_rettet()
@@ -392,17 +392,17 @@ Partial Public Class stamform
     End Sub
 
 
-    Private Sub TextBox2_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles enginesize.TextChanged
+    Private Sub enginesize_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles enginesize.TextChanged
         key_pressed = "Y"
 
     End Sub
 
-    Private Sub TextBox4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tyresize.TextChanged
+    Private Sub tyresize_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tyresize.TextChanged
         key_pressed = "Y"
 
     End Sub
 
-    Private Sub TextBox5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles weigth1.TextChanged
+    Private Sub weigth1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles weigth1.TextChanged
         key_pressed = "Y"
     End Sub
 
@@ -410,7 +410,7 @@ Partial Public Class stamform
 
     End Sub
 
-    Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles performance.TextChanged
+    Private Sub performance_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles performance.TextChanged
         key_pressed = "Y"
     End Sub
 
@@ -447,12 +447,12 @@ Partial Public Class stamform
     Private Sub Label38_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub TextBox3_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles alertmilage1.TextChanged
+    Private Sub alertmilage1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles alertmilage1.TextChanged
         key_pressed = "Y"
 
     End Sub
 
-    Private Sub TextBox5_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles alertlastmilage1.TextChanged
+    Private Sub alertlastmilage1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles alertlastmilage1.TextChanged
         key_pressed = "Y"
 
     End Sub
@@ -474,7 +474,7 @@ Partial Public Class stamform
 
     End Sub
 
-    Private Sub TextBox8_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles alertmilage2.TextChanged
+    Private Sub alertmilage2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles alertmilage2.TextChanged
         key_pressed = "Y"
 
     End Sub

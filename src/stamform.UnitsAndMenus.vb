@@ -166,7 +166,7 @@ Partial Public Class stamform
 
     End Sub
 
-    Private Sub DateTimePicker1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles forstreg.ValueChanged
+    Private Sub forstreg_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles forstreg.ValueChanged
         key_pressed = "Y"
     End Sub
 
