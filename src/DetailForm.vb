@@ -20,8 +20,8 @@ Public Class DetailForm
         err1 = 0
         ' Each character must lie between "0" and "9", so "12" passes while "1.5", "-2" and "1
         ' 000" fail. An empty box has no characters and passes.
-        For nxxx = 1 To Len(det_antal.Text)
-            If Mid(det_antal.Text, nxxx, 1) > "9" Or Mid(det_antal.Text, nxxx, 1) < "0" Then
+        For char_pos = 1 To Len(det_antal.Text)
+            If Mid(det_antal.Text, char_pos, 1) > "9" Or Mid(det_antal.Text, char_pos, 1) < "0" Then
                 err1 = 1
             End If
         Next
@@ -35,8 +35,8 @@ Public Class DetailForm
             result = "FEJL"
         Else
             err1 = 0
-            For nxxx = 1 To Len(det_pris.Text)
-                If Mid(det_pris.Text, nxxx, 1) > "9" Or Mid(det_pris.Text, nxxx, 1) < "0" Then
+            For char_pos = 1 To Len(det_pris.Text)
+                If Mid(det_pris.Text, char_pos, 1) > "9" Or Mid(det_pris.Text, char_pos, 1) < "0" Then
                     err1 = 1
                 End If
             Next
@@ -133,11 +133,11 @@ Public Class DetailForm
 
             If result <> "?" Then
                 resultx = result
-                resultz = FindDetail("/ROOT/EVENT", my_choice, "?", save_key, "", "DETAIL_TEXT_" & resultx, "S")
+                detail_text = FindDetail("/ROOT/EVENT", my_choice, "?", save_key, "", "DETAIL_TEXT_" & resultx, "S")
                 ' The key after the "¤" mark is what list2_SelectedIndexChanged reads back, so
                 ' this format and the mark must stay as they are. Only the first 60 characters of
                 ' the text are shown.
-                list2.Items.Add(Mid(resultz, 1, 60) + "   ¤" + resultx)
+                list2.Items.Add(Mid(detail_text, 1, 60) + "   ¤" + resultx)
             End If
         End While    ' resultx until ?
 

@@ -147,8 +147,8 @@ Public Class EventForm
             ' Each character must lie between "0" and "9", as DetailForm checks its numbers.
             err1 = 0
             If ekm = "" Then err1 = 1
-            For nxxx = 1 To Len(ekm)
-                If Mid(ekm, nxxx, 1) > "9" Or Mid(ekm, nxxx, 1) < "0" Then err1 = 1
+            For char_pos = 1 To Len(ekm)
+                If Mid(ekm, char_pos, 1) > "9" Or Mid(ekm, char_pos, 1) < "0" Then err1 = 1
             Next
             If err1 > 0 Then
                 If Mid(MY_Language, 1, 2) = "Da" Then

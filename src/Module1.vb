@@ -35,7 +35,7 @@ Module Module1
 
     'XML-editor global variable
 
-    Public nxxx As Integer
+    Public char_pos As Integer
     'Paint-and-input global variable's
     'Kilde1 = Form1
     Public event_panel_control As String
@@ -58,7 +58,7 @@ Module Module1
     Public Skal_Med As String
     'Kilde2 = Newevent
     Public free_val As Integer
-    Public resultz As String
+    Public detail_text As String
     Public MyFile As String
     'Kilde3 = muli_browser
     Public MY_Language As String
@@ -78,7 +78,7 @@ Module Module1
     Public workxx As String
     Public antal_events As Integer 'Global
     Public workerx As String
-    Public workxxxx As String
+    Public event_id As String
     Public worker As String
     Public med_sw As String
     Public kmseason As Double
@@ -97,10 +97,10 @@ Module Module1
     Public wmax As String
     Public mytext As String
     Public wtext As String
-    Public wtext1 As String
+    Public from_date As String
     Public pos As Integer
     Public myevent As String
-    Public workzz As String
+    Public padded_key As String
     Public point_sw As String
     Public err1 As Integer
     Public readsw As String
@@ -124,8 +124,8 @@ Module Module1
     Public xmldoc As DOMDocument
     Public list_index As Integer
     Public result As String ' for XML.EDIT.vb  current node text-value
-    Public ccccNode As IXMLDOMNode
-    Public ccnnnode As IXMLDOMNode
+    Public event_node As IXMLDOMNode
+    Public before_node As IXMLDOMNode
     Public delnode As IXMLDOMNode
     Public xnode As MSXML2.IXMLDOMElement
     Public xyynode As MSXML2.IXMLDOMElement
@@ -259,7 +259,7 @@ Module Module1
         While Not objxmldomnode Is Nothing
 
             If objxmldomnode.getAttribute("EVENTID") = Eventid Then
-                ccccNode = objxmldomnode
+                event_node = objxmldomnode
                 If objxmldomnode.hasChildNodes() = True Then
                     nodelist = objxmldomnode.childNodes()
                     For i = 0 To nodelist.length - 1
@@ -273,7 +273,7 @@ Module Module1
                                 End If
                             End If
                             If found_sw = "Y" And xnode.nodeName = "DETAIL_LINES" Then
-                                ccccNode = objxmldomnode ' Format for AppendChild
+                                event_node = objxmldomnode ' Format for AppendChild
                                 nodelistx = xnode.childNodes
                                 For ii = 0 To nodelistx.length - 1
                                     xynode = xnode.childNodes.item(ii)
@@ -308,7 +308,7 @@ Module Module1
                                                     End If
                                                     If opret_ret_dis = "U" Then   'update
                                                         xynode.text = New_value
-                                                        ccccNode.replaceChild(xnode, xnode)
+                                                        event_node.replaceChild(xnode, xnode)
                                                     End If
                                                     If opret_ret_dis = "D" Then   'delete
                                                         'Remove element from XML.
@@ -367,8 +367,8 @@ Jump_to_End:
                             wtext = Mid(xnode.text, 7, 4) & Mid(xnode.text, 4, 2) & Mid(xnode.text, 1, 2)
                             ' For a partial log, styre_flag is "FROM" followed directly by
                             ' dd-mm-yyyy, so positions 5, 8 and 11 pick day, month and year.
-                            wtext1 = Mid(styre_flag, 11, 4) & Mid(styre_flag, 8, 2) & Mid(styre_flag, 5, 2)
-                            If Val(wtext1) > Val(wtext) Then
+                            from_date = Mid(styre_flag, 11, 4) & Mid(styre_flag, 8, 2) & Mid(styre_flag, 5, 2)
+                            If Val(from_date) > Val(wtext) Then
                                 Skal_Med = "N" 'Eventdatoen er ikke kommet endnu
                             Else
                                 Skal_Med = "Y" ' Eventdato er ok
@@ -440,14 +440,14 @@ Jump_to_End:
     ''' </summary>
     Public Sub insertnewnode(ByVal Node_level As String, ByVal Elemname As String, ByVal Attribname As String, ByVal Attribvalue As String, ByVal attribname1 As String, ByVal Text As String)
         root = xmldoc.documentElement
-        Dim xzzal As Object
-        xzzal = xmldoc.createElement(Node_level)
-        xzzal.setAttribute(Attribname, Text)
+        Dim new_event As Object
+        new_event = xmldoc.createElement(Node_level)
+        new_event.setAttribute(Attribname, Text)
         fnode = xmldoc.createElement(Elemname)
         fnode.setAttribute(attribname1, CType(Attribvalue, String))
-        xzzal.appendChild(fnode)
-        root.appendChild(xzzal)
-        xzzal = Nothing
+        new_event.appendChild(fnode)
+        root.appendChild(new_event)
+        new_event = Nothing
     End Sub
 
     ''' <summary>
@@ -461,7 +461,7 @@ Jump_to_End:
 
         While Not objxmldomnode Is Nothing
             If objxmldomnode.getAttribute("EVENTID") = Eventid Then
-                ccccNode = objxmldomnode
+                event_node = objxmldomnode
                 ' This is reset for each matching event, so the append decision after the loop
                 ' follows the last matching event only.
                 found_sw = "N"
@@ -473,7 +473,7 @@ Jump_to_End:
                             xxnode = xnode
                             found_sw = "Y"
                             xxnode.text = mytext
-                            ccccNode.replaceChild(xnode, xnode)
+                            event_node.replaceChild(xnode, xnode)
                         End If
                     Next
                 End If
@@ -484,7 +484,7 @@ Jump_to_End:
             cnode = xmldoc.createElement(Newnode)
             If Not NewAttrib = "" Then cnode.setAttribute(NewAttrib, Attrib_value)
             cnode.text = mytext
-            ccccNode.appendChild(cnode)
+            event_node.appendChild(cnode)
         End If
     End Sub
 
@@ -499,7 +499,7 @@ Jump_to_End:
         While Not objxmldomnode Is Nothing
 
             If objxmldomnode.getAttribute("EVENTID") = Eventid Then
-                ccccNode = objxmldomnode
+                event_node = objxmldomnode
                 found_sw = "N"
 
                 If objxmldomnode.hasChildNodes() = True Then
@@ -550,7 +550,7 @@ Jump_to_End:
         While Not objxmldomnode Is Nothing
 
             If objxmldomnode.getAttribute("EVENTID") = Eventid Then
-                ccccNode = objxmldomnode
+                event_node = objxmldomnode
                 If objxmldomnode.hasChildNodes() = True Then
                     nodelist = objxmldomnode.childNodes()
                     For i = 0 To nodelist.length - 1
@@ -655,7 +655,7 @@ Jump_to_End:
         Dim result As String = "?"
         While Not objxmldomnode Is Nothing
             If objxmldomnode.nodeName = "EVENT" Then find_eventx = objxmldomnode.getAttribute("EVENTID")
-            ccccNode = objxmldomnode
+            event_node = objxmldomnode
             If objxmldomnode.hasChildNodes() = True Then
                 nodelist = objxmldomnode.childNodes()
                 skip_flag = "Y"
@@ -715,7 +715,7 @@ Jump_to_End:
         ' The search stops at the first node whose key attribute equals Attribvalue exactly.
         While Not (objxmldomnode Is Nothing Or found_sw = "Y")
             cnt_nodes = cnt_nodes + 1
-            ccccNode = objxmldomnode ' Format for AppendChild
+            event_node = objxmldomnode ' Format for AppendChild
             found_sw = "N"
             If objxmldomnode.hasChildNodes() = True Then
                 nodelist = objxmldomnode.childNodes()
@@ -725,10 +725,10 @@ Jump_to_End:
                         ' Appending " - " means InStr always finds a space and a dash. A key
                         ' without a km part then yields an empty km text (Val 0) instead of the
                         ' whole key.
-                        workzz = xnode.getAttribute(attribname1) & " - "
+                        padded_key = xnode.getAttribute(attribname1) & " - "
 
-                        mkey_xmlkm = Mid(xnode.getAttribute(attribname1), InStr(workzz, " ", CompareMethod.Binary)) ' find km after date
-                        mkey_xmldate = Mid(xnode.getAttribute(attribname1), InStr(workzz, "-", CompareMethod.Binary) + 1, 10)
+                        mkey_xmlkm = Mid(xnode.getAttribute(attribname1), InStr(padded_key, " ", CompareMethod.Binary)) ' find km after date
+                        mkey_xmldate = Mid(xnode.getAttribute(attribname1), InStr(padded_key, "-", CompareMethod.Binary) + 1, 10)
                         mkey_xmldate = Mid(mkey_xmldate, 7, 4) & Mid(mkey_xmldate, 4, 2) & Mid(mkey_xmldate, 1, 2)
                         ' For "I", the 1-based position of the first node with a greater km, and
                         ' of the first with a later date, is remembered. 0 means none.
@@ -745,7 +745,7 @@ Jump_to_End:
                             ' loop. "Z" with no subnode renames the key attribute to newattr.
                             If opret_ret_dis = "D" Then
                                 gcnt_nodes = cnt_nodes
-                                delnode = ccccNode
+                                delnode = event_node
                             ElseIf subnode = "" And opret_ret_dis = "Z" Then
                                 xnode.setAttribute(attribname1, CType(newattr, String))
                             End If
@@ -756,7 +756,7 @@ Jump_to_End:
                                     result = xxnode.text
                                     If opret_ret_dis = "U" Then
                                         xxnode.text = NewText
-                                        ccccNode.replaceChild(xnode, xnode)
+                                        event_node.replaceChild(xnode, xnode)
                                         result = NewText
                                     End If
                                 End If
@@ -765,7 +765,7 @@ Jump_to_End:
                             If result = "??" And opret_ret_dis = "U" Then
                                 cnode = xmldoc.createElement(subnode)
                                 cnode.text = NewText
-                                ccccNode.appendChild(cnode)
+                                event_node.appendChild(cnode)
                                 result = NewText
                             End If
                             Exit For
@@ -808,7 +808,7 @@ Jump_to_End:
                 objxmldomnode = objnodelist.nextNode()
                 While Not (objxmldomnode Is Nothing Or found_sw = "Y")
                     cnt_nodes = cnt_nodes + 1
-                    ccnnnode = objxmldomnode
+                    before_node = objxmldomnode
                     If cnt_nodes >= gcnt_nodes Then Exit While
                     objxmldomnode = objnodelist.nextNode()
                 End While
@@ -818,7 +818,7 @@ Jump_to_End:
                 fnode.setAttribute(attribname1, CType(Attribvalue, String))
                 cnode.appendChild(fnode)
                 root = xmldoc.documentElement
-                root.insertBefore(cnode, ccnnnode) ' a new node (ex a new inserted U/L) The newnode is inserted (before) ccnode= the oldnode 
+                root.insertBefore(cnode, before_node) ' a new node (ex a new inserted U/L) The newnode is inserted (before) before_node= the oldnode 
                 result = "ADDERET"
             End If
         End If

@@ -424,7 +424,7 @@ Partial Public Class stamform
                             ' the type, date and mileage for an event.
                             workerx = xxnode.getAttribute("STAMP")
                             If workerx <> "" Then
-                                workxxxx = objxmldomnode.getAttribute("EVENTID")
+                                event_id = objxmldomnode.getAttribute("EVENTID")
                                 fil1 = Event_Translate(objxmldomnode.getAttribute("EVENTID"), "FRAXML")
                                 ' The stamp is expected as <prefix>-dd-MM-yyyy <mileage>. This
                                 ' takes the text from just after the first hyphen up to and
@@ -472,59 +472,59 @@ Partial Public Class stamform
                     ' EVENTID decides which single tab the event lands in. An EVENTID not listed
                     ' below still reaches the combined table.
                     If worker <> "" Then
-                        If workxxxx = "LOG" Then
+                        If event_id = "LOG" Then
                             ' Val stops at the first non-numeric character, so a missing or
                             ' non-numeric price shows as 0.00.
                             dt_log.Rows.Add(New Object() {worker_date, event_time, Mid(LTrim(event_text), 1), Format(Val(event_price), "##0.00")})
                             is_there_log = 1
                         End If
 
-                        If workxxxx = "REPAIR" Then
+                        If event_id = "REPAIR" Then
                             dt_rep.Rows.Add(New Object() {worker_date, event_time, Mid(LTrim(event_text), 1), Format(Val(event_price), "##0.00")})
                             is_there_rep = 1
                         End If
 
-                        If workxxxx = "SEASON_BEGIN" Then
+                        If event_id = "SEASON_BEGIN" Then
                             dt_season_start.Rows.Add(New Object() {worker_date, event_time, Mid(LTrim(event_text), 1), Format(Val(event_price), "##0.00")})
                             is_there_season_start = 1
                         End If
 
-                        If workxxxx = "SEASON_END" Then
+                        If event_id = "SEASON_END" Then
                             dt_season_slut.Rows.Add(New Object() {worker_date, event_time, Mid(LTrim(event_text), 1), Format(Val(event_price), "##0.00")})
                             is_there_season_slut = 1
                         End If
                         ' MISSING_TO_DO, CONTACT_INFO and HISTORY events carry only text. Their
                         ' date is blanked, so their row in the combined table has no date and
                         ' falls to the bottom of the descending sort.
-                        If workxxxx = "MISSING_TO_DO" Then
+                        If event_id = "MISSING_TO_DO" Then
                             dt_mangler.Rows.Add(New Object() {Mid(LTrim(event_text), 1)})
                             worker_date = ""
                             is_there_mangler = 1
                         End If
 
-                        If workxxxx = "FUELLING" Then
+                        If event_id = "FUELLING" Then
                             dt_tankning.Rows.Add(New Object() {worker_date, event_time, Mid(LTrim(event_text), 1), Format(Val(event_price), "##0.00")})
                             is_there_tankning = 1
                         End If
 
-                        If workxxxx = "ARRANGEMENT" Then
+                        If event_id = "ARRANGEMENT" Then
                             dt_arrangement.Rows.Add(New Object() {worker_date, event_time, Mid(LTrim(event_text), 1), Format(Val(event_price), "##0.00")})
                             is_there_arrangement = 1
                         End If
 
-                        If workxxxx = "CONTACT_INFO" Then
+                        If event_id = "CONTACT_INFO" Then
                             dt_kontakt.Rows.Add(New Object() {Mid(LTrim(event_text), 1)})
                             worker_date = ""
                             is_there_kontakt = 1
                         End If
-                        If workxxxx = "HISTORY" Then
+                        If event_id = "HISTORY" Then
 
                             dt_historie.Rows.Add(New Object() {Mid(LTrim(RTrim(event_text)), 1)})
                             worker_date = ""
                             is_there_historie = 1
                         End If
 
-                        If workxxxx = "MOT" Then
+                        If event_id = "MOT" Then
                             dt_syn.Rows.Add(New Object() {worker_date, event_time, Mid(LTrim(event_text), 1), Format(Val(event_price), "##0.00")})
                             is_there_syn = 1
                         End If
