@@ -62,11 +62,9 @@ Module Module1
     Public MyFile As String
     'Kilde3 = muli_browser
     Public MY_Language As String
-    Public browser_url As String
     ''' <summary>
     ''' Upper bounds are inclusive, giving 10000 rows of three columns each.
     ''' </summary>
-    Public url_tab(9999, 2) As String
     Public url2_tab(9999, 2) As String
     'Kilde4 = Multi_Vehicle
     Public VehichleName As String
@@ -75,16 +73,11 @@ Module Module1
     Public wcnt As Integer
     Public resultx As String
     'Kilde6 = XML_Edit
-    Public workxx As String
-    Public antal_events As Integer 'Global
     Public workerx As String
     Public event_id As String
     Public worker As String
-    Public med_sw As String
     Public kmseason As Double
     Public km_or_miles As String
-    Public eventdate1 As String
-    Public eventdate2 As String
     ''' <summary>
     ''' i and ii are loop counters shared by all the XML functions here. Calling one of them from
     ''' inside another's loop resets the outer counter.
@@ -109,7 +102,6 @@ Module Module1
     Public find_cnt As Integer
     Public find_eventx As String
     Public find_attribx As String
-    Public find_attribz As String
     Public cnt_nodes As Double
     Public gcnt_nodeskm As Double
     Public gcnt_nodesdate As String
@@ -122,13 +114,11 @@ Module Module1
 
     Public XMLOUTPATH As String
     Public xmldoc As DOMDocument
-    Public list_index As Integer
     Public result As String ' for XML.EDIT.vb  current node text-value
     Public event_node As IXMLDOMNode
     Public before_node As IXMLDOMNode
     Public delnode As IXMLDOMNode
     Public xnode As MSXML2.IXMLDOMElement
-    Public xyynode As MSXML2.IXMLDOMElement
     Public xynode As MSXML2.IXMLDOMNode
     Public cnode As MSXML2.IXMLDOMElement
     Public fnode As MSXML2.IXMLDOMElement
@@ -142,7 +132,6 @@ Module Module1
     Public nodelistx As MSXML2.IXMLDOMNodeList
     Public objnodelist As MSXML2.IXMLDOMNodeList
     Public odoc As MSXML2.DOMDocument
-    Public opret_ret_flag As String
     Public find_attrib As String
     Public find_event As String
     Public save_key As String
@@ -236,7 +225,6 @@ Module Module1
     Public Function Fillentries(ByVal Node_level As String, ByVal Eventid As String)
         objnodelist = xmldoc.selectNodes(Node_level)
         objxmldomnode = objnodelist.nextNode()
-        list_index = 1
         While (Not objxmldomnode Is Nothing)
             If (objxmldomnode.getAttribute("EVENTID") = Eventid) Then
                 myevent = objxmldomnode.getAttribute("EVENTID")
@@ -444,7 +432,7 @@ Jump_to_End:
         new_event = xmldoc.createElement(Node_level)
         new_event.setAttribute(Attribname, Text)
         fnode = xmldoc.createElement(Elemname)
-        fnode.setAttribute(attribname1, CType(Attribvalue, String))
+        fnode.setAttribute(attribname1, Attribvalue)
         new_event.appendChild(fnode)
         root.appendChild(new_event)
         new_event = Nothing
@@ -747,7 +735,7 @@ Jump_to_End:
                                 gcnt_nodes = cnt_nodes
                                 delnode = event_node
                             ElseIf subnode = "" And opret_ret_dis = "Z" Then
-                                xnode.setAttribute(attribname1, CType(newattr, String))
+                                xnode.setAttribute(attribname1, newattr)
                             End If
                             ' Only siblings after the key element are searched for subnode.
                             For ii = i + 1 To nodelist.length - 1
@@ -794,9 +782,9 @@ Jump_to_End:
             If gcnt_nodes = 0 Then
                 cnode = xmldoc.createElement(Node_level) 'sparede
                 root = xmldoc.documentElement
-                cnode.setAttribute(Attribname, CType(Text, String))
+                cnode.setAttribute(Attribname, Text)
                 fnode = xmldoc.createElement(Elemname)
-                fnode.setAttribute(attribname1, CType(Attribvalue, String))
+                fnode.setAttribute(attribname1, Attribvalue)
                 cnode.appendChild(fnode)
                 root.appendChild(cnode)
                 result = "ADDERET"
@@ -813,9 +801,9 @@ Jump_to_End:
                     objxmldomnode = objnodelist.nextNode()
                 End While
                 cnode = xmldoc.createElement(Node_level)
-                cnode.setAttribute(Attribname, CType(Text, String))
+                cnode.setAttribute(Attribname, Text)
                 fnode = xmldoc.createElement(Elemname)
-                fnode.setAttribute(attribname1, CType(Attribvalue, String))
+                fnode.setAttribute(attribname1, Attribvalue)
                 cnode.appendChild(fnode)
                 root = xmldoc.documentElement
                 root.insertBefore(cnode, before_node) ' a new node (ex a new inserted U/L) The newnode is inserted (before) before_node= the oldnode 

@@ -276,7 +276,7 @@ Public Class print_form
 
         End If
 
-        Dim line_no, field_pos, field_width, count As Integer
+        Dim field_width As Integer
 
 
         ' Values start 250 units right of their labels, which gives a fixed second column.
