@@ -291,8 +291,8 @@ Public Class DetailForm
             Else
                 result = MsgBox("Are you sure that you will delete this detail-line ?", MsgBoxStyle.YesNo)
             End If
-            ' 7 is MsgBoxResult.No. Any other answer goes on to delete all five nodes of the line.
-            If result = 7 Then
+            ' Any answer other than No goes on to delete all five nodes of the line.
+            If result = vbNo Then
                 Exit Sub
             End If
 

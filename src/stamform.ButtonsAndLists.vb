@@ -302,9 +302,8 @@ InvalidFile:
         End If
 
 
-        ' MsgBox returns MsgBoxResult; 7 is No. Any other result, here only Yes, deletes the file
-        ' immediately with no undo.
-        If resp = 7 Then
+        ' Any result other than No, here only Yes, deletes the file immediately with no undo.
+        If resp = vbNo Then
             Exit Sub
         Else
             ' Only the vehicle's file in MY_folder is removed; nothing else is touched.

@@ -17,9 +17,9 @@ Partial Public Class stamform
                 resp_felt = MsgBox("You have changed settings for this vehicle ! Will you save these changes ?", MsgBoxStyle.YesNo)
             End If
             ' ----------------------------- DID YOU CHOOSE TO SAVE ------------------------------------
-            If resp_felt = 6 Then '  YES  was clicked - we will save
-                ' A Yes answer returns 6. The save runs through Button3's click handler, which
-                ' reports failure by setting error_flag to "Y".
+            If resp_felt = vbYes Then '  YES  was clicked - we will save
+                ' The save runs through Button3's click handler, which reports failure by setting
+                ' error_flag to "Y".
                 Call Button3_Click(Button3, New System.EventArgs())
                 If error_flag = "Y" Then
                     ' "FEJL" is the only value that makes Button1_Click keep the form open, so a
