@@ -5,7 +5,6 @@ Imports System.Drawing.Imaging
 Imports System.Drawing.Printing
 Imports System.Drawing.Image
 Imports System.Drawing.Graphics
-Imports System.Drawing.ImageAttributes
 Imports System.Drawing.Point
 Imports System.Drawing.Size
 Imports Microsoft.VisualBasic.DateAndTime
