@@ -75,26 +75,26 @@ Partial Public Class stamform
             ' becomes "bike.jpg". Pictures inside the folder are thus stored relative to it.
             welcome1.Text = Mid(welcome1.Text, Len(MY_folder) + 2)
         End If
-        Dim MY_MY_directory As String
+        Dim picture_path As String
 
         ' A bare file name is resolved against MY_folder. Text containing any backslash or slash is used as
         ' an absolute path unchanged.
         If InStr(welcome1.Text, "\") = 0 And InStr(welcome1.Text, "/") = 0 Then
-            MY_MY_directory = MY_folder + "\" + welcome1.Text
+            picture_path = MY_folder + "\" + welcome1.Text
         Else
-            MY_MY_directory = welcome1.Text
+            picture_path = welcome1.Text
         End If
 
         ' Dir returns "" when no such file exists. That case clears the picture instead of letting
         ' the load throw.
-        MyFile = Microsoft.VisualBasic.Dir(MY_MY_directory, vbNormal)
+        MyFile = Microsoft.VisualBasic.Dir(picture_path, vbNormal)
      
   
         ' A file that exists but is not a readable image jumps to InvalidFile, which leaves the
         ' picture box blank.
         On Error GoTo InvalidFile
         If MyFile <> "" Then
-            PictureBox1.Image = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(MY_MY_directory)))
+            PictureBox1.Image = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(picture_path)))
         Else
             If Not PictureBox1.Image Is Nothing Then
                 ' The old image is disposed before it is dropped.
