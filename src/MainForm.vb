@@ -46,9 +46,9 @@ Public Class MainForm
         Dim TL As Double
         Dim WE As String
         Dim WEB As String
-        Dim Mwi As Integer
+        Dim screen_width As Integer
         Dim newn As String
-        Dim Wi As Integer
+        Dim screen_height As Integer
         max_urls = 500
         MY_setuppict = ""
         File1.Refresh()
@@ -281,14 +281,14 @@ whatever:
                 MsgBox("The program can be bought at " & MY_homepage)
             End If
         End If
-        ' Wi holds the height and Mwi the width. Both must meet the 1024*768 minimum.
-        Wi = My.Computer.Screen.Bounds.Height
-        Mwi = My.Computer.Screen.Bounds.Width
-        If Wi < 768 Or Mwi < 1024 Then
+        ' The screen must be at least 1024*768.
+        screen_height = My.Computer.Screen.Bounds.Height
+        screen_width = My.Computer.Screen.Bounds.Width
+        If screen_height < 768 Or screen_width < 1024 Then
             If Mid(MY_Language, 1, 2) = "Da" Then
-                MsgBox("skærmopløsning skal være mindst 1024*768. Din er sat til : " & Mwi & "*" & Wi)
+                MsgBox("skærmopløsning skal være mindst 1024*768. Din er sat til : " & screen_width & "*" & screen_height)
             Else
-                MsgBox("screenresolution has to be at least 1024*768. Yours are only set to : " & Mwi & "*" & Wi)
+                MsgBox("screenresolution has to be at least 1024*768. Yours are only set to : " & screen_width & "*" & screen_height)
             End If
         End If
         Me.Refresh()
