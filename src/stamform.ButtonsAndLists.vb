@@ -573,7 +573,7 @@ InvalidFile:
         EventForm.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
         check_om_rettet()
         If resp_felt = "FEJL" Then
             Exit Sub

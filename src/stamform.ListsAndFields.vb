@@ -457,7 +457,7 @@ Partial Public Class stamform
 
     End Sub
 
-    Private Sub TabPage6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage6.Click
+    Private Sub TabPage6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage6.Click
 
     End Sub
 
